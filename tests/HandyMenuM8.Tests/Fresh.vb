@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Security.Principal
 Imports System.Threading
@@ -50,6 +51,11 @@ Friend Module Fresh
         Application.DoEvents()
         Return Forms.FrmMain
     End Function
+
+    ''' <summary>This raises a control's MouseDown as a press of the left button does.</summary>
+    Public Sub PressOn(target As Control)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+    End Sub
 
     Public Sub SetSetting(name As String, value As String)
         Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", name, value)
