@@ -9,4 +9,4 @@ source stubs/env.sh
 HOME=$(mktemp -d)
 export HOME STUB_LOG=$HOME/stub.log
 cd tests/HandyMenuM8.Tests/bin/Debug/net48
-xvfb-run -a mono "$runner" HandyMenuM8.Tests.dll "$@"
+xvfb-run -a mono "$runner" HandyMenuM8.Tests.dll -noappdomain "$@"

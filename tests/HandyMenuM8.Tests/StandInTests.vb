@@ -3,7 +3,7 @@ Imports System.IO
 Public Class StandInTests
 
     ''' <summary>This waits for the stand-ins to write the lines, as Shell starts them and goes on.</summary>
-    Private Shared Function Records(count As Integer) As String()
+    Friend Shared Function Records(count As Integer) As String()
         Dim lines() As String = {}
         For tries = 1 To 50
             lines = File.ReadAllLines(Environment.GetEnvironmentVariable("STUB_LOG"))
@@ -63,6 +63,28 @@ Public Class StandInTests
                 Dim seconds = Double.Parse(File.ReadAllText("/proc/uptime").Split(" "c)(0), Globalization.CultureInfo.InvariantCulture)
                 Assert.InRange(seconds / 60 - minutes, 0, 1.1)
                 Assert.Matches("^\d+ days \d+ hours \d+ minutes $", main.UptimeToolStripMenuItem.Text)
+            End Sub)
+    End Sub
+End Class
+
+Public Class PowerPanelTests
+
+    <Fact>
+    Public Sub ThePanelsButtonsActAndCloseItAndHomeRestoresTheAboutWindow()
+        Fresh.Run(
+            Sub()
+                Dim main = Start()
+                SetSetting("Confirm", "OFF")
+                Dim panel = Forms.frmPerform
+                panel.Show()
+                panel.cmdReboot.PerformClick()
+                Assert.Equal({"shutdown -r -t 05"}, StandInTests.Records(1))
+                Assert.True(panel.IsDisposed)
+
+                Forms.frmPerform.Show()
+                Forms.frmPerform.cmdSettings.PerformClick()
+                Assert.True(main.Visible)
+                Assert.False(main.HandyMenuM8.Visible)
             End Sub)
     End Sub
 End Class
