@@ -57,6 +57,20 @@ Friend Module Fresh
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
     End Sub
 
+    ''' <summary>This waits for the stand-ins to write the lines, as Shell starts them and goes on.</summary>
+    Public Function Records(count As Integer) As String()
+        Dim lines() As String = {}
+        For tries = 1 To 50
+            lines = File.ReadAllLines(Environment.GetEnvironmentVariable("STUB_LOG"))
+            If lines.Length >= count Then
+                Exit For
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+        Array.Sort(lines, StringComparer.Ordinal)
+        Return lines
+    End Function
+
     Public Sub SetSetting(name As String, value As String)
         Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", name, value)
     End Sub

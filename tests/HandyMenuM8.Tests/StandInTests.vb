@@ -2,20 +2,6 @@ Imports System.IO
 
 Public Class StandInTests
 
-    ''' <summary>This waits for the stand-ins to write the lines, as Shell starts them and goes on.</summary>
-    Friend Shared Function Records(count As Integer) As String()
-        Dim lines() As String = {}
-        For tries = 1 To 50
-            lines = File.ReadAllLines(Environment.GetEnvironmentVariable("STUB_LOG"))
-            If lines.Length >= count Then
-                Exit For
-            End If
-            Threading.Thread.Sleep(100)
-        Next
-        Array.Sort(lines, StringComparer.Ordinal)
-        Return lines
-    End Function
-
     <Fact>
     Public Sub WithConfirmOffEachPowerItemRunsItsCommand()
         Fresh.Run(
@@ -78,7 +64,7 @@ Public Class PowerPanelTests
                 Dim panel = Forms.frmPerform
                 panel.Show()
                 panel.cmdReboot.PerformClick()
-                Assert.Equal({"shutdown -r -t 05"}, StandInTests.Records(1))
+                Assert.Equal({"shutdown -r -t 05"}, Records(1))
                 Assert.True(panel.IsDisposed)
 
                 Forms.frmPerform.Show()
