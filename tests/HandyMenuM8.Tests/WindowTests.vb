@@ -50,6 +50,10 @@ Public Class WindowTests
                 Assert.False(main.HandyMenuM8.Visible)
                 Assert.StartsWith("HandyMenuM8 0.6b", main.txtAbout.Text)
 
+                ' The file that the Help button opens, under the InstallPath stored on first run, is a CHM.
+                Dim help = IO.File.ReadAllBytes(Setting("InstallPath") & "\handymenum8.chm")
+                Assert.Equal("ITSF", Text.Encoding.ASCII.GetString(help, 0, 4))
+
                 PressOn(main.cmdHide)
                 Assert.False(main.Visible)
                 Assert.True(main.HandyMenuM8.Visible)
