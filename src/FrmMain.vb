@@ -14,7 +14,8 @@ Public Class FrmMain
 
 #Region "Private Declarations"
     Private Declare Function LockWorkStation Lib "user32.dll" () As Long
-    Private Declare Function GetTickCount Lib "kernel32" () As UInteger
+    Private Declare Function GetTickCount64 Lib "kernel32" () As ULong
+    Private Declare Function SetSuspendState Lib "powrprof.dll" (ByVal hibernate As Boolean, ByVal forceCritical As Boolean, ByVal disableWakeEvent As Boolean) As Boolean
 
     Private Property Bold As System.Drawing.Font
     Private Property MsgBoxResult As Microsoft.VisualBasic.MsgBoxResult
@@ -37,7 +38,7 @@ Public Class FrmMain
 
         Dim OS As Version = Environment.OSVersion.Version
         'Windows 7 Major: 6 Minor: 1
-        If OS.Major = 6 And OS.Minor < 1 Then
+        If OS.Major < 6 Or (OS.Major = 6 And OS.Minor < 1) Then
             If MessageBox.Show("Your version of Windows is not supported. This was made for Windows 7/8.", "HandyMenuM8 - Incorrect OS", MessageBoxButtons.OK, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
                 ' End stops the process without disposing the form, so the tray icon is hidden
                 ' first. Otherwise it would stay in the notification area until the pointer passes
@@ -85,9 +86,10 @@ Public Class FrmMain
         Dim ProgramKey As String
         Dim EnterEntry As Boolean = False
         Dim EnterEntry2 As Boolean = False
-        RegVar = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+        RegVar = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", False)
 
         Listing = RegVar.GetValueNames()
+        RegVar.Close()
 
         ' Detection needs a Run value named exactly HandyMenuM8, and its data is not read.
         For Each ProgramKey In Listing
@@ -112,7 +114,7 @@ Public Class FrmMain
         On Error Resume Next
         Dim ut, days, hrs, mins, secs As Long
         ' Get the milliseconds since the system started.
-        Dim uptime As Long = GetTickCount()
+        Dim uptime As Long = GetTickCount64()
         ut = uptime
         ' Subtracting the remainder first makes each division exact, so the Double that / returns
         ' goes into the Long without rounding. Example: 93,784,000 ms gives 1 day, 7,384,000 left
@@ -187,13 +189,13 @@ Public Class FrmMain
         brdrTaskManager = Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "InstallPath", Nothing)
 
         ' First run is detected by a missing InstallPath, and only then are defaults written.
-        ' Paths come from CurDir, the working directory at that moment. StartUp, Username,
-        ' HideHandy and CustomIcon are not written here, so they rely on the fallbacks passed to
-        ' GetValue below.
+        ' Paths come from the folder that holds the program. StartUp, Username, HideHandy and
+        ' CustomIcon are not written here, so they rely on the fallbacks passed to GetValue below.
         If brdrTaskManager = Nothing Then
             Dim brdrNewKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\HandyMenuM8", True)
-            Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "InstallPath", CurDir)
-            Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "MainIcon", CurDir & "\MainIcon.ico")
+            Dim Folder As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
+            Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "InstallPath", Folder)
+            Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "MainIcon", Folder & "\MainIcon.ico")
             Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "Lock", "ON")
             Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "LogOff", "ON")
             Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "Uptime", "ON")
@@ -203,7 +205,7 @@ Public Class FrmMain
             Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "Confirm", "ON")
             Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "BootToDesktop", "OFF")
             Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "LeftClick", "Disabled")
-            Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "About", CurDir & "\About.txt")
+            Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "About", Folder & "\About.txt")
         End If
 
         '-------------------------------------------------------------------------
@@ -245,6 +247,7 @@ Public Class FrmMain
 
         DefaultIcon = Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "MainIcon", Install & "\MainIcon.ico")
 
+        Dim OldImage As System.Drawing.Image = frmSettings.picIcon.Image
         If CustomIcon = "ON" Then
             ' Image.FromFile raises on a missing or unreadable file. Resume Next then runs the
             ' following lines, so the check box and path text are still updated while the tray
@@ -258,6 +261,8 @@ Public Class FrmMain
             HandyMenuM8.Icon = System.Drawing.Icon.ExtractAssociatedIcon(DefaultIcon)
             frmSettings.chkCustomIcon.Checked = False
         End If
+        ' The image that was replaced is released, and with it its file.
+        If OldImage IsNot Nothing AndAlso OldImage IsNot frmSettings.picIcon.Image Then OldImage.Dispose()
         '-------------------------------------------------------------------------
         'Lock
         Lock = Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "Lock", "ON")
@@ -353,12 +358,13 @@ Public Class FrmMain
             frmSettings.chkConfirmOnOff.Checked = False
         End If
 
-        About = Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "About", Microsoft.VisualBasic.CurDir & "\About.txt")
+        About = Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "About", Install & "\About.txt")
 
         ' If the file cannot be opened, reader stays Nothing and ReadToEnd fails too, so txtAbout
         ' keeps its designer text.
         reader = New System.IO.StreamReader(About)
         txtAbout.Text = reader.ReadToEnd()
+        reader.Close()
 
         Me.HandyMenuM8.Visible = True
         ' NotifyIcon.Text takes at most 63 characters in this framework and throws beyond that.
@@ -458,12 +464,12 @@ Public Class FrmMain
 
         If Confirm = "ON" Then
             If MessageBox.Show("Are you sure that you want to Hybrid Suspend the PC?", "HandyMenuM8 - Hybrid Suspend PC?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                ' This is the action behind the item labelled Sleep. /hybrid is accepted only with
-                ' /s, so the command shuts the PC down, prepared for fast startup.
-                Shell("shutdown /hybrid /s", AppWinStyle.MinimizedFocus)
+                ' This is the action behind the item labelled Sleep. It suspends the PC, and
+                ' Windows makes that a hybrid sleep where the power plan allows it.
+                SetSuspendState(False, False, False)
             End If
         ElseIf Confirm = "OFF" Then
-            Shell("shutdown /hybrid /s", AppWinStyle.MinimizedFocus)
+            SetSuspendState(False, False, False)
         End If
     End Sub
 #End Region
@@ -853,7 +859,7 @@ Public Class FrmMain
     Private Sub ServicesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ServicesToolStripMenuItem.Click
         On Error Resume Next
 
-        Process.Start("C:\WINDOWS\system32\compmgmt.msc")
+        Process.Start("compmgmt.msc")
     End Sub
 
     Private Sub AboutSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutSettingsToolStripMenuItem.Click

@@ -11,7 +11,7 @@ Public Class StandInTests
                 For Each item In {main.LockPCToolStripMenuItem, main.LogOffToolStripMenuItem, main.HibernateToolStripMenuItem, main.HybridSuspendToolStripMenuItem, main.RebootToolStripMenuItem, main.ShutdownToolStripMenuItem}
                     item.PerformClick()
                 Next
-                Assert.Equal({"LockWorkStation", "shutdown -l", "shutdown -r -t 05", "shutdown -s -t 05", "shutdown /h", "shutdown /hybrid /s"}, Records(6))
+                Assert.Equal({"LockWorkStation", "SetSuspendState 0 0 0", "shutdown -l", "shutdown -r -t 05", "shutdown -s -t 05", "shutdown /h"}, Records(6))
             End Sub)
     End Sub
 
