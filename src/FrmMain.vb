@@ -32,7 +32,7 @@ Public Class FrmMain
     End Sub
 #End Region
 
-#Region "16 bit or 32 bit CheckOS()"
+#Region "CheckOS()"
     Public Sub CheckOS()
         On Error Resume Next
 
@@ -84,7 +84,7 @@ Public Class FrmMain
         Dim RegVar As RegistryKey
         Dim Listing() As String
         Dim ProgramKey As String
-        Dim EnterEntry As Boolean = False
+        Dim EntryFound As Boolean = False
         Dim EnterEntry2 As Boolean = False
         RegVar = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", False)
 
@@ -94,13 +94,13 @@ Public Class FrmMain
         ' Detection needs a Run value named exactly HandyMenuM8, and its data is not read.
         For Each ProgramKey In Listing
             If ProgramKey = "HandyMenuM8" Then
-                EnterEntry = True
+                EntryFound = True
             End If
         Next
 
         ' CheckSettings also sets this box from the StartUp setting, so whichever runs last
         ' decides.
-        If EnterEntry = True Then
+        If EntryFound = True Then
             frmSettings.chkStartOnWin.Checked = True
         Else
             frmSettings.chkStartOnWin.Checked = False
@@ -143,16 +143,16 @@ Public Class FrmMain
 #Region "Boot To The Desktop"
     Public Sub BootToTheDesktop()
 
-        Dim TaskManagerResults As String
+        Dim BootToDesktop As String
         ' GetValue returns the "OFF" fallback only when the value is missing. A missing key gives
         ' Nothing, which matches neither branch.
-        TaskManagerResults = Registry.GetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "BootToDesktop", "OFF")
+        BootToDesktop = Registry.GetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "BootToDesktop", "OFF")
 
         ' Ctrl+Esc goes through SendKeys, which needs the form's message loop to be running.
-        If TaskManagerResults = "ON" Then
+        If BootToDesktop = "ON" Then
             SendKeys.Send("^{ESC}")
             frmSettings.chkBootToDesktop.Checked = True
-        ElseIf TaskManagerResults = "OFF" Then
+        ElseIf BootToDesktop = "OFF" Then
             frmSettings.chkBootToDesktop.Checked = False
         End If
 
@@ -185,13 +185,13 @@ Public Class FrmMain
 
         Dim reader As System.IO.StreamReader
 
-        Dim brdrTaskManager As Object
-        brdrTaskManager = Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "InstallPath", Nothing)
+        Dim InstallPath As Object
+        InstallPath = Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "InstallPath", Nothing)
 
         ' First run is detected by a missing InstallPath, and only then are defaults written.
         ' Paths come from the folder that holds the program. StartUp, Username, HideHandy and
         ' CustomIcon are not written here, so they rely on the fallbacks passed to GetValue below.
-        If brdrTaskManager = Nothing Then
+        If InstallPath = Nothing Then
             Dim brdrNewKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\HandyMenuM8", True)
             Dim Folder As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
             Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "InstallPath", Folder)
