@@ -567,7 +567,7 @@ Public Class FrmMain
     ''' With FormBorderStyle None there is no frame, so a flat border is drawn around the client
     ''' area on each paint.
     ''' </summary>
-    Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub FrmMain_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Dim rectForm As Rectangle = Me.ClientRectangle
         rectForm.Inflate(0, 0)
         ControlPaint.DrawBorder3D(e.Graphics, rectForm, Border3DStyle.Flat)

@@ -128,7 +128,7 @@ Public Class frmPerform
     ''' <summary>
     ''' This runs on every repaint, so the border is redrawn whenever the form is invalidated.
     ''' </summary>
-    Private Sub Form1_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
+    Private Sub frmPerform_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
 
         Dim borderRectangle As Rectangle = ClientRectangle
         ' Inflating by zero leaves the rectangle as the full client area, so the border sits on

@@ -90,7 +90,7 @@ Public Class frmSettings
         lblToolTip.Text = "......"
     End Sub
 
-    Private Sub Form1_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
+    Private Sub frmSettings_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
         ' The form has no window border, so this flat edge is its outline, as on the other forms.
         ControlPaint.DrawBorder3D(e.Graphics, ClientRectangle, Border3DStyle.Flat)
     End Sub
