@@ -45,7 +45,6 @@ Public Class FrmMain
                 ' over it.
                 HandyMenuM8.Visible = False
                 End
-                End
             End If
         End If
 
@@ -69,7 +68,6 @@ Public Class FrmMain
             If MessageBox.Show("HandyMenuM8 is already running. Only 1 instance of it should run at the same time.", "HandyMenuM8 - I'm already running.", MessageBoxButtons.OK, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
                 HandyMenuM8.Visible = False
                 End
-                End
             End If
         End If
     End Sub
@@ -85,7 +83,6 @@ Public Class FrmMain
         Dim Listing() As String
         Dim ProgramKey As String
         Dim EntryFound As Boolean = False
-        Dim EnterEntry2 As Boolean = False
         RegVar = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", False)
 
         Listing = RegVar.GetValueNames()
@@ -114,8 +111,7 @@ Public Class FrmMain
         On Error Resume Next
         Dim ut, days, hrs, mins, secs As Long
         ' Get the milliseconds since the system started.
-        Dim uptime As Long = GetTickCount64()
-        ut = uptime
+        ut = GetTickCount64()
         ' Subtracting the remainder first makes each division exact, so the Double that / returns
         ' goes into the Long without rounding. Example: 93,784,000 ms gives 1 day, 7,384,000 left
         ' gives 2 hours, 184,000 left gives 3 minutes and 4,000 left gives 4 seconds.
@@ -192,7 +188,6 @@ Public Class FrmMain
         ' Paths come from the folder that holds the program. StartUp, Username, HideHandy and
         ' CustomIcon are not written here, so they rely on the fallbacks passed to GetValue below.
         If InstallPath = Nothing Then
-            Dim brdrNewKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\HandyMenuM8", True)
             Dim Folder As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
             Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "InstallPath", Folder)
             Registry.SetValue("HKEY_CURRENT_USER\Software\HandyMenuM8", "MainIcon", Folder & "\MainIcon.ico")
